@@ -1082,7 +1082,7 @@ nxt_obj:
             On Error GoTo tag
             txt_name = dlg.FileName
             ' ".RTF" is always appended, so choosing "table.rtf" saves "table.rtf.RTF".
-            RichTextBox1.SaveFile(txt_name + ".RTF")
+            RichTextBox1.SaveFile(txt_name + ".RTF", RichTextBoxStreamType.RichText)
             MsgBox("DONE")
 
             Exit Sub

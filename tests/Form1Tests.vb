@@ -164,6 +164,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ExportedTableLoadsBack()
+        Dim form = Loaded()
+        Click(form.Button7, Path.Combine(dir, "out"))
+        Assert.Equal("DONE", messages.Last())
+        Click(form.Button1, Path.Combine(dir, "out.RTF"))
+        Assert.Equal({"o1", "o2", "o3", "o4"}, form.CheckedListBox1.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
     Public Sub WindowButtonsMinimiseAndHideTheHint()
         Dim form As New Form1
         form.Show()
