@@ -167,8 +167,8 @@ Public Class Form1
 
         alpha = Me.TextBox1.Text
         bita = Me.TextBox2.Text
-        TITA_ALPHA = Me.TextBox4.Text
-        TITA_BITA = Me.TextBox5.Text
+        TITA_ALPHA = Val(Me.TextBox4.Text)
+        TITA_BITA = Val(Me.TextBox5.Text)
         Me.CheckedListBox1.Items.Clear()
 
         Dim i, j As Integer
@@ -277,8 +277,8 @@ err:
         alpha = Me.TextBox1.Text
         bita = Me.TextBox2.Text
 
-        TITA_ALPHA = Me.TextBox4.Text
-        TITA_BITA = Me.TextBox5.Text
+        TITA_ALPHA = Val(Me.TextBox4.Text)
+        TITA_BITA = Val(Me.TextBox5.Text)
 
         MsgBox("NEW ALPHA , BETA VALUES ARE : " + alpha.ToString + " , " + bita.ToString + _
        "  NEW THETA-ALPHA , THETA-BETA VALUES ARE : " + TITA_ALPHA.ToString + " , " + TITA_BITA.ToString)

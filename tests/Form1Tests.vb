@@ -88,6 +88,9 @@ Public Class Form1Tests
         Assert.Equal({"o1", "o2", "o3", "o4"}, form.CheckedListBox1.Items.Cast(Of String)())
         Assert.Equal("data was successfully supplied .. check objects positivity please", messages.Last())
         Assert.True(form.Button9.Visible)
+        form.TextBox4.Text = ""
+        Click(form.Button1, Path.Combine(dir, "table.rtf"))
+        Assert.Equal(4, form.CheckedListBox1.Items.Count)
     End Sub
 
     <Fact>
@@ -105,7 +108,10 @@ Public Class Form1Tests
         form.TextBox4.Text = "2"
         form.TextBox5.Text = "3"
         Click(form.Button3)
-        Assert.Equal("NEW ALPHA , BETA VALUES ARE : 1 , 0  NEW THETA-ALPHA , THETA-BETA VALUES ARE : 2 , 3", messages.Single())
+        form.TextBox5.Text = ""
+        Click(form.Button3)
+        Assert.Equal({"NEW ALPHA , BETA VALUES ARE : 1 , 0  NEW THETA-ALPHA , THETA-BETA VALUES ARE : 2 , 3",
+                      "NEW ALPHA , BETA VALUES ARE : 1 , 0  NEW THETA-ALPHA , THETA-BETA VALUES ARE : 2 , 0"}, messages)
     End Sub
 
     <Fact>
