@@ -74,9 +74,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' True when every nonblank name in b.objects occurs in a.objects. This is a substring test, so
-    ''' "o1" counts as present in "o10". An empty b is contained in anything. a.objects must not be
-    ''' Nothing, which is why init_program has to run before any search.
+    ''' True when every nonblank name in b.objects occurs in a.objects. Names are compared whole, so
+    ''' "o1" does not count as present in "o10". An empty b is contained in anything. a.objects must
+    ''' not be Nothing, which is why init_program has to run before any search.
     ''' </summary>
     Public Function concept_contains_concept(ByVal a As concept, ByVal b As concept) As Boolean
 
@@ -92,7 +92,7 @@ Public Class Form1
 
             If tmp(i).ToString.Trim <> "" Then
 
-                If Not a.objects.Contains(tmp(i)) Then
+                If Not included(Split(a.objects, " "), tmp(i)) Then
                     ans = False
                     Exit For
                 End If

@@ -60,9 +60,9 @@ Public Class Form1Tests
         Return form
     End Function
 
-    Private Function Learned() As Form1
-        Dim form = Loaded()
-        form.CheckedListBox1.SetItemChecked(3, True)
+    Private Function Learned(Optional table As String = example, Optional negative As Integer = 3) As Form1
+        Dim form = Loaded(table)
+        form.CheckedListBox1.SetItemChecked(negative, True)
         Click(form.Button9)
         Click(form.Button22)
         Return form
@@ -130,6 +130,10 @@ Public Class Form1Tests
         Assert.Equal("PROPER FEATURES ARE: " & Environment.NewLine & ">>> [(o1 o2 o3),( b)]" & Environment.NewLine, form.TextBox3.Text)
         Assert.Equal("DONE.", form.Label6.Text)
         Assert.True(form.Button23.Visible)
+        ' o1 is part of the name o10, yet (o10 o2 o1) is not within the stored (o10 o2).
+        form = Learned(example.Replace("o1 1 1 0 0", "o10 1 1 0 0").Replace("o4 1 0 0 1", "o1 1 1 0 1"), 2)
+        Assert.Equal("PROPER FEATURES ARE: " & Environment.NewLine & ">>> [(o10 o2),( a b)]" & Environment.NewLine &
+                     Environment.NewLine & ">>> [(o10 o2 o1),( a b)]" & Environment.NewLine, form.TextBox3.Text)
     End Sub
 
     <Fact>
