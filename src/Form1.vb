@@ -341,13 +341,13 @@ err:
                 For j = 1 To objects_num
                     If objs(i).Trim = objects_attributes(j, 0).Trim Then
 
-                        GoTo tag1
+                        GoTo check_cell
                     End If
                 Next
 
 ' When no row matches, j ends at objects_num + 1, a row that is blank after a normal load. A name
 ' missing from the table therefore never rules an attribute out.
-tag1:
+check_cell:
                 ' Only the exact cell text "0" means the object lacks the attribute; any other
                 ' value, blank included, counts as having it.
                 If objects_attributes(j, k).Trim = "0" Then
@@ -588,7 +588,7 @@ repeat:
 
                 get_objects_atrributes(c)
 
-                Dim true_object As Short = 0
+                Dim concept_state As Short = 0
 
                 Dim next_closure As String
 
@@ -598,7 +598,7 @@ repeat:
 
                     If validity(c) = "valid" Then
 
-                        true_object = 1
+                        concept_state = 1
 
                     End If
 
@@ -611,7 +611,7 @@ repeat:
                                        c.attributes + ")]" + next_closure)
 
 
-                        true_object = 2
+                        concept_state = 2
 
                         ' global_concept_index starts at 0 and is raised before the store, so
                         ' processed(0) stays the empty entry from init_program. More than 500000
@@ -628,7 +628,7 @@ repeat:
 
                     If validity(c) = "not valid" Then
 
-                        true_object = 3
+                        concept_state = 3
 
                     End If
 
@@ -638,7 +638,7 @@ repeat:
                 ' s1 is queued only when c was neither stored (2) nor "not valid" (3). Dropping
                 ' objects never raises the positive count, so no subset of a "not valid" extent
                 ' can reach alpha.
-                If true_object <> 3 And true_object <> 2 Then
+                If concept_state <> 3 And concept_state <> 2 Then
                     stk.Push(s1.Trim)
                     dakota.Add(s1.Trim, s1.Trim)
                 End If
@@ -1079,14 +1079,14 @@ nxt_obj:
         Dim txt_name As String
 
         If dlg.ShowDialog() = DialogResult.OK Then
-            On Error GoTo tag
+            On Error GoTo err
             txt_name = dlg.FileName
             ' ".RTF" is always appended, so choosing "table.rtf" saves "table.rtf.RTF".
             RichTextBox1.SaveFile(txt_name + ".RTF", RichTextBoxStreamType.RichText)
             MsgBox("DONE")
 
             Exit Sub
-tag:
+err:
             MsgBox(Err.Description)
         End If
 
@@ -1142,7 +1142,7 @@ tag:
 
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
 
         my_tita = 0
 
@@ -1245,7 +1245,7 @@ tag:
         Me.Button28.Visible = True
 
     End Sub
-    Private Sub Button2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
 
         ' Once these are hidden, loading a file again is the way back to the earlier steps.
         Me.Button9.Visible = False
