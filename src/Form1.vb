@@ -83,7 +83,6 @@ Public Class Form1
 
         Dim ans As Boolean = True
         Dim tmp() As String
-        ReDim tmp(max_limit)
         tmp = Split(b.objects, " ")
 
         Dim i As Integer
@@ -221,7 +220,7 @@ Public Class Form1
 
                 objects_num = i
 
-                s = RichTextBox1.Lines.GetValue(i)
+                s = RichTextBox1.Lines(i)
 
                 If String.IsNullOrEmpty(s) Then
                     Exit For
@@ -316,7 +315,6 @@ err:
         Dim attr() As String
 
         Dim objs() As String
-        ReDim objs(max_limit)
         objs = Split(c.objects, " ")
         Dim i, j, k As Integer
         Dim att_found As Boolean
@@ -397,8 +395,6 @@ nxt_att:
 
 
         Dim objs() As String
-
-        ReDim objs(max_limit)
 
         objs = Split(c.objects, " ")
 
@@ -546,7 +542,7 @@ repeat:
 
 repeat:
 
-        Dim obj(20) As String
+        Dim obj() As String
 
         ' (C,D) := the smallest pair from B according to the lectic order;
         ' B := B \ {(C,D)};
@@ -581,16 +577,11 @@ repeat:
             ' case, and Add would throw on a repeated key, which this Contains test prevents.
             If s1.Trim.Length > 0 And (Not dakota.Contains(s1.Trim)) Then
 
-                Dim c1 As New concept
-                c1.objects = s1.Trim
-
                 'REPEAT FOR ALL C IN D 
 
                 get_objects_atrributes(c)
 
                 Dim concept_state As Short = 0
-
-                Dim next_closure As String
 
                 ' Only the current extent c is tested here, not s1. c.objects was just replaced
                 ' from the stack, which is why its intent is recomputed on the line above.
@@ -605,10 +596,8 @@ repeat:
                     If validity(c) = "valid and solid" And c.attributes.Trim <> "" Then
 
 
-                        next_closure = System.Environment.NewLine
-
-                        TextBox3.AppendText(next_closure + ">>> [(" + c.objects + "),(" + _
-                                       c.attributes + ")]" + next_closure)
+                        TextBox3.AppendText(Environment.NewLine + ">>> [(" + c.objects + "),(" + _
+                                       c.attributes + ")]" + Environment.NewLine)
 
 
                         concept_state = 2
@@ -891,7 +880,7 @@ repeat:
         ' concept c 
         'to get concept attributes acording to it,s extent
 
-        Dim tmp(100) As String
+        Dim tmp() As String
         tmp = Split(c.objects, " ")
 
         Dim s1 As String
@@ -992,7 +981,7 @@ nxt_obj:
     ''' </summary>
     Public Sub remove_str_from_str(ByVal c1 As String, ByRef c2 As String)
 
-        Dim tmp(100) As String
+        Dim tmp() As String
 
         tmp = Split(c2, " ")
 
@@ -1127,7 +1116,7 @@ err:
 
         For Each index As Integer In CheckedListBox1.CheckedIndices
 
-            total_neg += " " + CheckedListBox1.Items.Item(index).ToString
+            total_neg += " " + CheckedListBox1.Items(index).ToString
             ' List index n is table row n + 1, since the header row is not listed.
             objects_positivity(index + 1).positivity = False
 
@@ -1201,13 +1190,12 @@ err:
 
         'collect all attributes and delete any duplicated
 
-        Dim tmp(100) As String
+        Dim tmp() As String
         Dim pp As String
 
         For Each pp In PROPER
             If Not String.IsNullOrEmpty(pp.ToString.Trim) Then
 
-                tmp = New String(100) {}
                 tmp = Split(pp, " ")
 
                 Dim s1 As String
@@ -1264,7 +1252,7 @@ err:
         'obtain my new obj attributes from list
         For Each index As Integer In CheckedListBox3.CheckedIndices
 
-            s = CheckedListBox3.Items.Item(index).ToString
+            s = CheckedListBox3.Items(index).ToString
 
 
             ' attrs holds no duplicates, so each checked attribute adds at most 1.
