@@ -89,7 +89,7 @@ Public Class Form1
 
         For i = 0 To UBound(tmp)
 
-            If tmp(i).ToString.Trim <> "" Then
+            If tmp(i).Trim <> "" Then
 
                 If Not included(Split(a.objects, " "), tmp(i)) Then
                     ans = False
@@ -401,11 +401,11 @@ nxt_att:
         k = UBound(objs)
         For i = 0 To k
 
-            If objs(i).ToString.Trim <> "" Then
+            If objs(i).Trim <> "" Then
 
                 For j = 0 To objects_num
 
-                    If objects_positivity(j).object_name = objs(i).ToString.Trim Then
+                    If objects_positivity(j).object_name = objs(i).Trim Then
 
                         If objects_positivity(j).positivity Then
                             cnt_positive += 1
@@ -561,7 +561,7 @@ repeat:
 
             For j As Integer = 0 To UBound(obj)
 
-                item_text = obj(j).ToString.Trim
+                item_text = obj(j).Trim
 
                 If Not String.IsNullOrEmpty(item_text.Trim) Then
 
@@ -893,12 +893,12 @@ repeat:
         For m1 = 1 To attributes_num
             For l = 0 To k
 
-                s1 = tmp(l).ToString.Trim
+                s1 = tmp(l).Trim
 
                 For i = 1 To objects_num
                     If objects_attributes(i, 0).Trim = s1 Then
 
-                        If objects_attributes(i, m1).ToString.Trim = "0" Then GoTo nxt_attr
+                        If objects_attributes(i, m1).Trim = "0" Then GoTo nxt_attr
 
                     End If
                 Next
@@ -907,7 +907,7 @@ repeat:
             Next
 
 
-            c.attributes += " " + objects_attributes(0, m1).ToString.Trim
+            c.attributes += " " + objects_attributes(0, m1).Trim
 
 nxt_attr:
 
@@ -1004,7 +1004,7 @@ nxt_obj:
 
         For i = 0 To k
 
-            c2 += " " + tmp(i).ToString
+            c2 += " " + tmp(i)
 
         Next
 
@@ -1145,7 +1145,7 @@ err:
 
         ' Row objects_num is the blank line that ended loading, so it only adds a space.
         For i = 1 To objects_num
-            galois_lattice(0).objects = galois_lattice(0).objects + " " + objects_attributes(i, 0).ToString.Trim
+            galois_lattice(0).objects = galois_lattice(0).objects + " " + objects_attributes(i, 0).Trim
         Next
 
         get_objects_atrributes(galois_lattice(0))
@@ -1194,7 +1194,7 @@ err:
         Dim pp As String
 
         For Each pp In PROPER
-            If Not String.IsNullOrEmpty(pp.ToString.Trim) Then
+            If Not String.IsNullOrEmpty(pp.Trim) Then
 
                 tmp = Split(pp, " ")
 
@@ -1202,7 +1202,7 @@ err:
 
                 For J = 0 To UBound(tmp)
 
-                    s1 = tmp(J).ToString.Trim
+                    s1 = tmp(J).Trim
 
                     If Not String.IsNullOrEmpty(s1) Then
 
@@ -1223,8 +1223,8 @@ err:
         ' found in attrs count.
         For I = 1 To attributes_num
 
-            If objects_attributes(0, I).ToString.Trim <> "" Then
-                Me.CheckedListBox3.Items.Add(objects_attributes(0, I).ToString.Trim)
+            If objects_attributes(0, I).Trim <> "" Then
+                Me.CheckedListBox3.Items.Add(objects_attributes(0, I).Trim)
             End If
 
         Next
